@@ -29,7 +29,7 @@ Public Class Form1
             If Not validInput.Contains(charTest) Then
                 ' Replace drops every copy of this character, not just the one at i.
                 fixedText = fixedText.Replace(charTest, String.Empty)
-                charactersRemoved = 1
+                charactersRemoved += 1
             End If
         Next
 
@@ -53,6 +53,10 @@ Public Class Form1
             MsgBox("Please enter a disk size", vbExclamation + vbOKOnly)
             txtDiskSize.Focus()
             Exit Sub
+        ElseIf Not Int32.TryParse(txtDiskSize.Text, Nothing) Then
+            MsgBox("Please enter a smaller disk size", vbExclamation + vbOKOnly)
+            txtDiskSize.Focus()
+            Exit Sub
         ElseIf Me.comboxRAIDLevel.SelectedItem = "" Then
             MsgBox("Please choose a RAID level", vbExclamation + vbOKOnly)
             Me.comboxRAIDLevel.Focus()
@@ -60,7 +64,7 @@ Public Class Form1
 
         Else
             Dim ANSDisks As Integer
-            Dim ANSDiskSize As Integer
+            Dim ANSDiskSize As Long
             Dim FinalResult As Object
             Dim intRaid As Object
 

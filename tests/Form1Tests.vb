@@ -30,8 +30,11 @@ Public Class Form1Tests
                                    Next
                                End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         Return messages
     End Function
 
@@ -53,8 +56,9 @@ Public Class Form1Tests
     <InlineData("RAID 10", 8, "2000", "2")>
     <InlineData("RAID 50", 6, "2000", "2")>
     <InlineData("RAID 6", 5, "1500", "1.5")>
-    Public Sub Calculate_WritesUsableSizeInGBAndTB(level As String, disks As Integer, gb As String, tb As String)
-        Assert.Empty(Calculate(disks, "500", level))
+    <InlineData("RAID 0", 4, "8589934588", "8589934.6", "2147483647")>
+    Public Sub Calculate_WritesUsableSizeInGBAndTB(level As String, disks As Integer, gb As String, tb As String, Optional diskSize As String = "500")
+        Assert.Empty(Calculate(disks, diskSize, level))
         Assert.Equal(gb, form.txtCapacityGB.Text)
         Assert.Equal(tb, form.txtCapacityTB.Text)
     End Sub
@@ -76,6 +80,7 @@ Public Class Form1Tests
     <Theory>
     <InlineData(0, "500", "RAID 0", "Please select more than 1 disk")>
     <InlineData(4, "", "RAID 0", "Please enter a disk size")>
+    <InlineData(4, "99999999999", "RAID 0", "Please enter a smaller disk size")>
     <InlineData(4, "500", Nothing, "Please choose a RAID level")>
     Public Sub Calculate_InputChecksWriteNoResult(disks As Integer, diskSize As String, level As String, message As String)
         Assert.Equal({message}, Calculate(disks, diskSize, level))
