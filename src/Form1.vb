@@ -3,7 +3,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btnCalculate.Click
+    Private Sub btnCalculate_Click(sender As System.Object, e As System.EventArgs) Handles btnCalculate.Click
         CalcRAID()
     End Sub
 
