@@ -43,9 +43,7 @@ Public Class Form1
     ''' </summary>
     Sub CalcRAID()
 
-        ' The string is converted to a number for the comparison, so this tests for a count of
-        ' zero.
-        If Convert.ToDouble(Me.txtNumberofDisks.Value) = "0" Then
+        If Me.txtNumberofDisks.Value = 0 Then
             MsgBox("Please select more than 1 disk", vbExclamation + vbOKOnly)
             txtNumberofDisks.Focus()
             Exit Sub
