@@ -64,7 +64,6 @@ Public Class Form1
             Dim ANSDisks As Integer
             Dim ANSDiskSize As Long
             Dim FinalResult As Object
-            Dim intRaid As Object
 
             ' The NumericUpDown keeps its default range, 0 to 100, in whole steps.
             ANSDisks = Int32.Parse(Me.txtNumberofDisks.Value)
@@ -74,9 +73,6 @@ Public Class Form1
             Select Case Me.comboxRAIDLevel.SelectedItem
 
                 Case "RAID 0"
-                    intRaid = "0"
-
-
                     ' Striping uses every disk, so 4 disks of 500 GB give 2000 GB.
                     FinalResult = ANSDiskSize * ANSDisks
                     txtCapacityGB.Text = FinalResult
@@ -85,15 +81,10 @@ Public Class Form1
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
 
                 Case "RAID 1"
-                    intRaid = "1"
-
-
-                    If intRaid = "1" Then
-                        If ANSDisks < 2 Then
-                            MsgBox("RAID 1 requires a minimum of 2 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 2 Then
+                        MsgBox("RAID 1 requires a minimum of 2 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     ' Mirroring halves the raw size, so 4 disks of 500 GB give 1000 GB.
@@ -102,15 +93,10 @@ Public Class Form1
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
 
                 Case "RAID 5"
-                    intRaid = "5"
-
-
-                    If intRaid = "5" Then
-                        If ANSDisks < 3 Then
-                            MsgBox("RAID 5 requires a minimum of 3 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 3 Then
+                        MsgBox("RAID 5 requires a minimum of 3 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     ' One disk's worth goes to parity, so 4 disks of 500 GB give 1500 GB.
@@ -119,13 +105,10 @@ Public Class Form1
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
 
                 Case "RAID 0+1"
-                    intRaid = "01"
-                    If intRaid = "01" Then
-                        If ANSDisks < 4 Then
-                            MsgBox("RAID 0+1 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 4 Then
+                        MsgBox("RAID 0+1 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     FinalResult = (ANSDiskSize * ANSDisks) / 2
@@ -133,15 +116,10 @@ Public Class Form1
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
 
                 Case "RAID 10"
-                    intRaid = "10"
-
-
-                    If intRaid = "10" Then
-                        If ANSDisks < 4 Then
-                            MsgBox("RAID 10 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 4 Then
+                        MsgBox("RAID 10 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     FinalResult = (ANSDiskSize * ANSDisks) / 2
@@ -149,15 +127,10 @@ Public Class Form1
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
 
                 Case "RAID 50"
-                    intRaid = "50"
-
-
-                    If intRaid = "50" Then
-                        If ANSDisks < 6 Then
-                            MsgBox("RAID 50 requires a minimum of 6 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 6 Then
+                        MsgBox("RAID 50 requires a minimum of 6 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     ' Two disks' worth go to parity, so 6 disks of 500 GB give 2000 GB.
@@ -165,15 +138,10 @@ Public Class Form1
                     txtCapacityGB.Text = FinalResult
                     txtCapacityTB.Text = Math.Round(FinalResult / 1000, 1)
                 Case "RAID 6"
-                    intRaid = "6"
-
-
-                    If intRaid = "6" Then
-                        If ANSDisks < 4 Then
-                            MsgBox("RAID 6 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
-                            Me.txtNumberofDisks.Focus()
-                            Exit Sub
-                        End If
+                    If ANSDisks < 4 Then
+                        MsgBox("RAID 6 requires a minimum of 4 disks", vbExclamation + vbOKOnly)
+                        Me.txtNumberofDisks.Focus()
+                        Exit Sub
                     End If
 
                     ' Two disks' worth go to parity, so 6 disks of 500 GB give 2000 GB.
